@@ -20,3 +20,9 @@ End Class
     Public Property ProductKey As String
 
 End Class
+
+Public Enum ProductKeyUpgradeResult
+    Failure = -1
+    Unknown = 0
+    Success = 1
+End Enum

@@ -8,3 +8,11 @@
 
     Public Property Result As UssRenewalResult
 End Class
+<Serializable> Public Class UssRenewalPair
+End Class
+
+Public Enum UssRenewalResult
+    Failure = -1
+    Unknown = 0
+    Success = 1
+End Enum
