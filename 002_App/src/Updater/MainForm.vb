@@ -19,7 +19,7 @@ Partial Class MainForm
     Private uRM As Mutex
     Private Notifications As New h.CommandRelay(AppGlobals.CacheFolder)
     Private ErrorReports As Integer = 0
-    Private connectProducts As New List(Of f.ProductEntry)
+    Friend connectProducts As New List(Of k.ProductItem)
     Private ManualUpdate As Boolean = True
     Private hideNotifications As Boolean = True
     Private selectedReports As New List(Of String)
@@ -31,8 +31,80 @@ Partial Class MainForm
         InitializeComponent()
     End Sub
 
+    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+        AppService.RefreshProducts(Me)
+        LoadProducts()
+        LoadErrorReportProducts()
+        LoadErrorReports()
+        AppService.UpdateAccountStatus(Me)
+    End Sub
+
+#Region "Lists"
+    Private Sub LoadProducts()
+        ListViewProducts.Items.Clear()
+        For Each product As k.ProductItem In connectProducts
+            Dim item As New ListViewItem(New String() {product.WebName, product.InstalledVersion, product.AvailableVersion})
+            item.Tag = product
+            ListViewProducts.Items.Add(item)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The error reports in the log folder, by file name.
+    ''' </summary>
+    Private Function ReadErrorReports() As Dictionary(Of String, LoggedExceptionInformation)
+        Dim reports As New Dictionary(Of String, LoggedExceptionInformation)
+        If Directory.Exists(AppGlobals.LogFolder) Then
+            For Each reportPath As String In Directory.GetFiles(AppGlobals.LogFolder)
+                Dim reportFile As String = Path.GetFileName(reportPath)
+                reports.Add(reportFile, AppService.LoadErrorReport(reportFile, AppGlobals.LogFolder))
+            Next
+        End If
+        Return reports
+    End Function
+
+    ''' <summary>
+    ''' One item per product named among the error reports, after "Other", which shows them all.
+    ''' </summary>
+    Private Sub LoadErrorReportProducts()
+        ToolStripComboBoxErrorReportsProducts.Items.Clear()
+        ToolStripComboBoxErrorReportsProducts.Items.Add(New g.ComboBoxItem With {.Text = "Other"})
+        For Each webName As String In ReadErrorReports().Values.Select(Function(report) report.WebName).Distinct()
+            ToolStripComboBoxErrorReportsProducts.Items.Add(New g.ComboBoxItem With {.Text = webName})
+        Next
+    End Sub
+
+    Private Sub ClearErrorReports()
+        ListViewErrorReports.Items.Clear()
+        ToolStripStatusLabelSubmitted.Text = "0"
+        ToolStripStatusLabelUnsubmitted.Text = "0"
+    End Sub
+
+    ''' <summary>
+    ''' Lists the error reports of finalProduct, or all of them while it is "Other", and counts the
+    ''' submitted and unsubmitted ones.
+    ''' </summary>
+    Private Sub LoadErrorReports()
+        Dim submitted As Integer = 0
+        ClearErrorReports()
+        For Each entry As KeyValuePair(Of String, LoggedExceptionInformation) In ReadErrorReports()
+            Dim report As LoggedExceptionInformation = entry.Value
+            If finalProduct = "Other" OrElse report.WebName = finalProduct Then
+                Dim item As New ListViewItem(New String() {report.ReportID, report.WebName, report.ModuleName, report.Version, DateTimeOffset.FromUnixTimeSeconds(report.Timestamp).LocalDateTime.ToString(), report.ErrorCode})
+                item.Tag = entry.Key
+                ListViewErrorReports.Items.Add(item)
+                If AppService.GetErrorReportStatus(entry.Key, AppGlobals.LogFolder) = ErrorReportStatus.Submitted Then
+                    submitted += 1
+                End If
+            End If
+        Next
+        ToolStripStatusLabelSubmitted.Text = submitted.ToString()
+        ToolStripStatusLabelUnsubmitted.Text = (ListViewErrorReports.Items.Count - submitted).ToString()
+    End Sub
+#End Region
+
 #Region "Tool Strip Button Click"
-    Private Sub ToolStripButtonReinstall_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonReinstall_Click(sender As Object, e As EventArgs) Handles ToolStripButtonReinstall.Click
         Try
             If AppService.IsServerAvailable() Then
                 Dim result As DialogResult
@@ -45,7 +117,7 @@ Partial Class MainForm
                         product = CType(item.Tag, k.ProductItem)
                         setupPath = Path.GetTempPath() & product.WebName & ""
                         If File.Exists(setupPath) Then
-                            Directory.Delete(setupPath, True)
+                            File.Delete(setupPath)
                         End If
                         Using client As New WebClient()
                             client.Proxy = Nothing
@@ -71,7 +143,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonUninstall_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonUninstall_Click(sender As Object, e As EventArgs) Handles ToolStripButtonUninstall.Click
         Dim result As DialogResult
         Dim product As k.ProductItem
         Dim item As ListViewItem
@@ -100,18 +172,18 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonCheckForUpdates_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonCheckForUpdates_Click(sender As Object, e As EventArgs) Handles ToolStripButtonCheckForUpdates.Click
         If Not AppService.IsServerAvailable() Then
             MessageBox.Show("" & ResourceStrings.MsgNoConnectServer, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
     End Sub
 #End Region
 
 #Region "Error Reports"
-    Private Sub ListViewErrorReports_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewErrorReports_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewErrorReports.SelectedIndexChanged
         Try
             ToolStripButtonUploadReports.Enabled = ListViewErrorReports.SelectedItems.Count > 0
             ToolStripButtonDeleteReport.Enabled = (ListViewErrorReports.SelectedItems.Count > 0)
@@ -126,7 +198,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripComboBoxErrorReportsProducts_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ToolStripComboBoxErrorReportsProducts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBoxErrorReportsProducts.SelectedIndexChanged
         Try
             Dim selectedItem As g.ComboBoxItem = CType(ToolStripComboBoxErrorReportsProducts.SelectedItem, g.ComboBoxItem)
             finalProduct = selectedItem.Text
@@ -136,7 +208,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonRefreshErrorReports_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonRefreshErrorReports_Click(sender As Object, e As EventArgs) Handles ToolStripButtonRefreshErrorReports.Click
         Try
             ToolStripButtonUploadReports.Enabled = False
             ToolStripButtonDeleteReport.Enabled = False
@@ -163,7 +235,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonUploadReports_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonUploadReports_Click(sender As Object, e As EventArgs) Handles ToolStripButtonUploadReports.Click
         Dim count As Integer
         Dim item As ListViewItem
         Dim reportFile As String
@@ -193,7 +265,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonDeleteReport_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonDeleteReport_Click(sender As Object, e As EventArgs) Handles ToolStripButtonDeleteReport.Click
         Try
             Dim result As DialogResult
             result = MessageBox.Show(ResourceStrings.AskToDeleteErrorReport, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -209,7 +281,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripButtonAutoReport_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonAutoReport_Click(sender As Object, e As EventArgs) Handles ToolStripButtonAutoReport.Click
         Try
             AppGlobals.Session.AutoReportErrors = ToolStripButtonAutoReport.Checked
         Catch ex As Exception
@@ -219,11 +291,11 @@ Partial Class MainForm
 #End Region
 
 #Region "Account"
-    Private Sub ToolStripButtonSignIn_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonSignIn_Click(sender As Object, e As EventArgs) Handles ToolStripButtonSignIn.Click
         Try
-            If AppGlobals.Session.AccountData.User = "Other" Then
-                b.WindowHub.Forms.Login.ShowDialog()
-                If AppGlobals.Session.AccountData.User <> "Other" Then
+            If AppGlobals.Session.Account.UserName = "Other" Then
+                My.Forms.Login.ShowDialog()
+                If AppGlobals.Session.Account.UserName <> "Other" Then
                     AppService.UpdateAccountStatus(Me)
                 End If
             Else
@@ -234,7 +306,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Dim websiteUrl As String
         Try
             If AppGlobals.Session.ClientInformation.Info.WebsiteUrl = Nothing Then
@@ -249,7 +321,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripDropDownButtonSignedIn_ButtonClick(sender As Object, e As EventArgs)
+    Private Sub ToolStripDropDownButtonSignedIn_ButtonClick(sender As Object, e As EventArgs) Handles ToolStripDropDownButtonSignedIn.ButtonClick
         Try
             Process.Start(ResourceStrings.WebsiteAccountUrl & ToolStripDropDownButtonSignedIn.Text)
         Catch ex As Exception
@@ -257,11 +329,11 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub ToolStripSplitButtonSignIn_ButtonClick(sender As Object, e As EventArgs)
-        b.WindowHub.Forms.Login.ShowDialog()
+    Private Sub ToolStripSplitButtonSignIn_ButtonClick(sender As Object, e As EventArgs) Handles ToolStripSplitButtonSignIn.ButtonClick
+        My.Forms.Login.ShowDialog()
     End Sub
 
-    Private Sub CreateAnAccountToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CreateAnAccountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateAnAccountToolStripMenuItem.Click
         Try
             Process.Start(ResourceStrings.WebsiteAccountUrl)
         Catch ex As Exception
@@ -269,7 +341,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub OpenMyAccountToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenMyAccountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenMyAccountToolStripMenuItem.Click
         Try
             Process.Start(ResourceStrings.WebsiteAccountUrl & ToolStripDropDownButtonSignedIn.Text)
         Catch ex As Exception
@@ -277,7 +349,7 @@ Partial Class MainForm
         End Try
     End Sub
 
-    Private Sub SignOutToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub SignOutToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles SignOutToolStripMenuItem1.Click
         Try
             Dim result As DialogResult
             result = MessageBox.Show(ResourceStrings.AskToSignOut, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -294,10 +366,14 @@ Partial Class MainForm
             MessageBox.Show("" & ex.Message, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
+
+    Private Sub BackgroundWorkerSignIn_RunWorkerCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerSignIn.RunWorkerCompleted
+        AppService.UpdateAccountStatus(Me)
+    End Sub
 #End Region
 
 #Region "Connect Tasks"
-    Private Sub TimerConnectTask_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerConnectTask_Tick(sender As Object, e As EventArgs) Handles TimerConnectTask.Tick
         Try
             TimerConnectTask.Stop()
             If Not AppService.IsProcessRunning("") Then
@@ -315,8 +391,8 @@ Partial Class MainForm
                 Dim result As DialogResult
                 result = MessageBox.Show(ResourceStrings.AskToReinstallConnect, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = DialogResult.Yes Then
-                    b.WindowHub.Forms.DownloadUpdate.StartPosition = FormStartPosition.CenterScreen
-                    b.WindowHub.Forms.DownloadUpdate.ShowDialog()
+                    My.Forms.DownloadUpdate.StartPosition = FormStartPosition.CenterScreen
+                    My.Forms.DownloadUpdate.ShowDialog()
                     Return
                 End If
                 End

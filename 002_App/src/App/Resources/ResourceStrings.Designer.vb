@@ -12,6 +12,82 @@ Namespace App.Resources
         
         Private resourceCulture As Global.System.Globalization.CultureInfo
         
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("ResourceStrings", GetType(ResourceStrings).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Friend ReadOnly Property AskToDeleteErrorReport() As String
+            Get
+                Return ResourceManager.GetString("AskToDeleteErrorReport", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AskToReinstallConnect() As String
+            Get
+                Return ResourceManager.GetString("AskToReinstallConnect", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AskToReinstallProducts() As String
+            Get
+                Return ResourceManager.GetString("AskToReinstallProducts", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AskToSignOut() As String
+            Get
+                Return ResourceManager.GetString("AskToSignOut", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property AskToUninstallProducts() As String
+            Get
+                Return ResourceManager.GetString("AskToUninstallProducts", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MsgNoConnectServer() As String
+            Get
+                Return ResourceManager.GetString("MsgNoConnectServer", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MsgSubmittedErrorReport() As String
+            Get
+                Return ResourceManager.GetString("MsgSubmittedErrorReport", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MsgSubmittedErrorReports() As String
+            Get
+                Return ResourceManager.GetString("MsgSubmittedErrorReports", resourceCulture)
+            End Get
+        End Property
+        
         Friend ReadOnly Property StatusCriticalError_16x() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Status-Critical_Error-16x", resourceCulture)

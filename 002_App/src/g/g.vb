@@ -1,0 +1,13 @@
+Namespace g
+    Friend Class ComboBoxItem
+        Public Text As String
+
+        Public Overrides Function ToString() As String
+            Return Text
+        End Function
+    End Class
+
+    Friend Class WebClient2
+        Inherits Net.WebClient
+    End Class
+End Namespace
