@@ -7,7 +7,7 @@ namespace Configuration
         /// <summary>
         /// Hands the bytes to the encoder's input: the window starts at offset and spans length bytes.
         /// </summary>
-        internal static void yq(int offset, int length, byte[] data, DeflateTables.DeflateInput input)
+        internal static void SetInput(int offset, int length, byte[] data, DeflateTables.DeflateInput input)
         {
             input.Data = data;
             input.Offset = offset;
@@ -17,7 +17,7 @@ namespace Configuration
         /// <summary>
         /// Stores the code lengths in the tree, one entry per symbol.
         /// </summary>
-        internal static void yq(DeflateTables.HuffmanTree tree, byte[] codeLengths)
+        internal static void SetCodeLengths(DeflateTables.HuffmanTree tree, byte[] codeLengths)
         {
             tree.CodeLengths = new short[codeLengths.Length];
             for (int index = 0; index < codeLengths.Length; index++)

@@ -75,7 +75,7 @@ namespace Data
                 Input = new DeflateInput();
                 Window = new DeflateWindow();
                 State = 2;
-                LicenseValidator.yq(0, data.Length, data, Input);
+                LicenseValidator.SetInput(0, data.Length, data, Input);
             }
         }
 
@@ -161,7 +161,7 @@ namespace Data
 
             public HuffmanTree(byte[] codeLengths)
             {
-                LicenseValidator.yq(this, codeLengths);
+                LicenseValidator.SetCodeLengths(this, codeLengths);
             }
         }
 
