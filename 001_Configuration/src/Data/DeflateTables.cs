@@ -74,7 +74,7 @@ namespace Data
             {
                 Input = new DeflateInput();
                 Window = new DeflateWindow();
-                State = 2;
+                State = State2;
                 LicenseValidator.SetInput(0, data.Length, data, Input);
             }
         }
@@ -102,7 +102,7 @@ namespace Data
 
             private const int WindowMask = 32767;
 
-            internal byte[] WindowBuffer = new byte[32768];
+            internal byte[] WindowBuffer = new byte[WindowSize];
 
             internal int WindowPosition;
 
@@ -264,11 +264,11 @@ namespace Data
 
             internal OutputBuffer Output;
 
-            internal HuffmanEncoder.CodeTree LiteralTree;
+            internal CodeTree LiteralTree;
 
-            internal HuffmanEncoder.CodeTree DistanceTree;
+            internal CodeTree DistanceTree;
 
-            internal HuffmanEncoder.CodeTree CodeLengthTree;
+            internal CodeTree CodeLengthTree;
 
             internal short[] Tokens;
 
@@ -292,13 +292,13 @@ namespace Data
                 // Literal tree covers 286 codes with at least 257 elements (256 literals plus
                 // end-of-block), distance tree 30 codes, code-length tree 19 codes limited to
                 // 7-bit lengths while the other two allow 15.
-                LiteralTree = new HuffmanEncoder.CodeTree(this, 286, 257, 15);
-                DistanceTree = new HuffmanEncoder.CodeTree(this, 30, 1, 15);
-                CodeLengthTree = new HuffmanEncoder.CodeTree(this, 19, 4, 7);
+                LiteralTree = new CodeTree(this, LiteralCount, 257, 15);
+                DistanceTree = new CodeTree(this, DistanceCount, 1, 15);
+                CodeLengthTree = new CodeTree(this, CodeLengthCount, 4, 7);
                 // Tokens and TokenFlags are sized alike at 16384 entries and indexed together, so
                 // resizing one requires resizing the other.
-                Tokens = new short[16384];
-                TokenFlags = new byte[16384];
+                Tokens = new short[BufferSize];
+                TokenFlags = new byte[BufferSize];
             }
 
             public sealed class CodeTree
@@ -409,8 +409,8 @@ namespace Data
                 WindowBuffer = new byte[65536];
                 // HashHead and HashPrev each have 32768 entries, matching HashSize and WindowSize
                 // so positions masked by 32767 index them directly.
-                HashHead = new short[32768];
-                HashPrev = new short[32768];
+                HashHead = new short[HashSize];
+                HashPrev = new short[WindowSize];
                 // CurrentMatch and PreviousMatch start at 1, below MinMatch, so no match is
                 // treated as pending before any input arrives.
                 CurrentMatch = PreviousMatch = 1;
@@ -423,7 +423,7 @@ namespace Data
             /// Compressed output is staged in a 64 KB buffer; BitBits and BitCount hold bits not
             /// yet written out as a full byte.
             /// </summary>
-            protected internal byte[] Buffer = new byte[65536];
+            internal byte[] Buffer = new byte[65536];
 
             internal int BitPosition;
 
