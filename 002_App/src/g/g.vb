@@ -6,8 +6,4 @@ Namespace g
             Return Text
         End Function
     End Class
-
-    Friend Class WebClient2
-        Inherits Net.WebClient
-    End Class
 End Namespace

@@ -24,7 +24,7 @@ Friend Module AppGlobals
 
     Friend Session As Global.k.AppSettings
 
-    Friend Client As g.WebClient2
+    Friend Client As Net.WebClient
 
     Friend IsOffline As Boolean
 
