@@ -24,7 +24,7 @@ Partial Class MainForm
     Private hideNotifications As Boolean = True
     Private selectedReports As New List(Of String)
     Private finalProduct As String = "Other"
-    Private uninstallReturnCode As Integer = 0
+    Private taskStartFailures As Integer = 0
     Friend _viewModel As FormModel
 
     Public Sub New()
@@ -384,10 +384,10 @@ Partial Class MainForm
                         taskProcess.Start()
                     End Using
                 Catch ex As Exception
-                    uninstallReturnCode += 1
+                    taskStartFailures += 1
                 End Try
             End If
-            If uninstallReturnCode >= 5 Then
+            If taskStartFailures >= 5 Then
                 Dim result As DialogResult
                 result = MessageBox.Show(ResourceStrings.AskToReinstallConnect, AppGlobals.BuildInfo.CompanyName & "" & AppGlobals.BuildInfo.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = DialogResult.Yes Then
