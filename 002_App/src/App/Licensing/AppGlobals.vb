@@ -83,8 +83,6 @@ Friend Module AppGlobals
         Public Comment As String
 
         Public Sub New(ByVal flagValue As Integer)
-            Size = 0
-
             Flags = flagValue
 
             ' Fields are pre-filled to their SizeConst lengths; longer values are truncated when
@@ -106,8 +104,6 @@ Friend Module AppGlobals
         Public Region As System.Globalization.RegionInfo
 
         Public Sub New(ByVal source As RegionSnapshot)
-            MyBase.New()
-
             ' A Nothing source leaves Region unset instead of throwing.
             If source Is Nothing Then Exit Sub
 
